@@ -1,0 +1,28 @@
+Public Class CUpdate
+
+    ''' <summary>
+    ''' This flag is shared across the program. It is set True on success, and a failed call leaves
+    ''' it unchanged.
+    ''' </summary>
+    Public Shared Correcto As Boolean
+    Public Shared Sub Update(ByVal Sql As String)
+        ' Open is outside the Try, so the connection must be closed on entry.
+        Conexion.Open()
+        Dim SqlComandoInstruccion As New OleDb.OleDbCommand()
+        SqlComandoInstruccion.Connection = Conexion
+        SqlComandoInstruccion.Transaction = Conexion.BeginTransaction()
+        Try
+            SqlComandoInstruccion.CommandText = Sql
+            SqlComandoInstruccion.ExecuteNonQuery()
+            SqlComandoInstruccion.Transaction.Commit()
+            Correcto = True
+            Return
+        Catch ex As Exception
+            SqlComandoInstruccion.Transaction.Rollback()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Informacion del Sistema")
+        Finally
+            Conexion.Close()
+        End Try
+    End Sub
+
+End Class
