@@ -1,8 +1,7 @@
 Public Class CUpdate
 
     ''' <summary>
-    ''' This flag is shared across the program. It is set True on success, and a failed call leaves
-    ''' it unchanged.
+    ''' This flag is shared across the program. It is set True on success and False on failure.
     ''' </summary>
     Public Shared Correcto As Boolean
     Public Shared Sub Update(ByVal Sql As String)
@@ -19,6 +18,7 @@ Public Class CUpdate
             Return
         Catch ex As Exception
             SqlComandoInstruccion.Transaction.Rollback()
+            Correcto = False
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Informacion del Sistema")
         Finally
             Conexion.Close()

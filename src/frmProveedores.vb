@@ -48,6 +48,7 @@ Partial Public Class frmProveedores
 
         Label2.Visible = True
         txtNotas.Visible = True
+        Regilla.CheckBoxes = True
 
         Limpiar()
         Regilla.Items.Clear()
@@ -182,7 +183,7 @@ Partial Public Class frmProveedores
             S = S & ",'" & Comillas(Regilla.Items(i).SubItems(1).Text) & "'"
             S = S & ",'" & Comillas(Regilla.Items(i).SubItems(2).Text) & "'"
             S = S & ",'" & Comillas(Regilla.Items(i).SubItems(3).Text) & "'"
-            If txtNotas.Text = "" Then
+            If Regilla.Items(i).SubItems(5).Text = "" Then
                 S = S & ",'" & Nothing & "')"
             Else
                 S = S & ",'" & Comillas(Regilla.Items(i).SubItems(5).Text) & "')"
@@ -266,7 +267,7 @@ Partial Public Class frmProveedores
                 ' character, so "12abc" gives 12 and "" gives 0.
                 Cad = Cad & ", Lectura=" & Val(Regilla.Items(i).SubItems(2).Text)
                 Cad = Cad & ", Dosis='" & Comillas(Regilla.Items(i).SubItems(3).Text) & "'"
-                If txtNotas.Text = "" Then
+                If Regilla.Items(i).SubItems(5).Text = "" Then
                     Cad = Cad & ", Notas='" & Nothing & "'"
                 Else
                     Cad = Cad & ", Notas='" & Comillas(Regilla.Items(i).SubItems(5).Text) & "'"

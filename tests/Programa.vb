@@ -9,8 +9,8 @@ Imports Xunit
 ''' <summary>
 ''' Starts the program by its own Sub main, on a new Diabetes.mdb, and runs a test's steps inside
 ''' its message loop, one step a tick once the main window is up. A second timer answers each
-''' message box as it opens (OK unless the test queued other answers) and keeps its text. The last
-''' step done, the main window is closed and main returns.
+''' message box as it opens and keeps its text: a Yes/No question takes the next answer that the
+''' test queued, any other box OK. The last step done, the main window is closed and main returns.
 ''' </summary>
 Public Class Programa
     Public Shared ReadOnly Carpeta As String = AppDomain.CurrentDomain.BaseDirectory
@@ -36,8 +36,8 @@ Public Class Programa
         AddHandler Respondedor.Tick,
             Sub()
                 For Each Caja In Abiertos().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso Respondidos.Add(f))
-                    Mensajes.Add(CStr(Caja.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Caja)))
-                    Caja.DialogResult = If(Respuestas.Count > 0, Respuestas.Dequeue(), DialogResult.OK)
+                    Mensajes.Add(CStr(Campo(Caja, "msgbox_text")))
+                    Caja.DialogResult = If(CType(Campo(Caja, "msgbox_buttons"), MessageBoxButtons) = MessageBoxButtons.YesNo, Respuestas.Dequeue(), DialogResult.OK)
                 Next
                 If Cronometro.Elapsed.TotalSeconds > 60 Then
                     Fallo = If(Fallo, New TimeoutException("The steps did not end"))
@@ -72,6 +72,10 @@ Public Class Programa
         End Try
         If Fallo IsNot Nothing Then ExceptionDispatchInfo.Capture(Fallo).Throw()
     End Sub
+
+    Private Shared Function Campo(ByVal Caja As Form, ByVal Nombre As String) As Object
+        Return Caja.GetType().GetField(Nombre, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Caja)
+    End Function
 
     Public Shared Function Abiertos() As List(Of Form)
         Return Application.OpenForms.Cast(Of Form)().ToList()
