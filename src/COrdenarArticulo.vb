@@ -9,8 +9,8 @@ Public Class COrdenarArticulo
         Dim X As System.Windows.Forms.ListViewItem = CType(o1, System.Windows.Forms.ListViewItem)
         Dim Y As System.Windows.Forms.ListViewItem = CType(o2, System.Windows.Forms.ListViewItem)
 
-        If X.SubItems(1).ToString.ToUpper > Y.SubItems(1).ToString.ToUpper Then Return 1
-        If X.SubItems(1).ToString.ToUpper < Y.SubItems(1).ToString.ToUpper Then Return -1
+        If X.SubItems(1).Text.ToUpper > Y.SubItems(1).Text.ToUpper Then Return 1
+        If X.SubItems(1).Text.ToUpper < Y.SubItems(1).Text.ToUpper Then Return -1
         Return 0
     End Function
 
