@@ -37,7 +37,7 @@ Public Class Programa
             Sub()
                 For Each Caja In Abiertos().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso Respondidos.Add(f))
                     Mensajes.Add(CStr(Campo(Caja, "msgbox_text")))
-                    Caja.DialogResult = If(CType(Campo(Caja, "msgbox_buttons"), MessageBoxButtons) = MessageBoxButtons.YesNo, Respuestas.Dequeue(), DialogResult.OK)
+                    Caja.DialogResult = If(CType(Campo(Caja, "msgbox_buttons"), MessageBoxButtons) = MessageBoxButtons.YesNo AndAlso Respuestas.Count > 0, Respuestas.Dequeue(), DialogResult.OK)
                 Next
                 If Cronometro.Elapsed.TotalSeconds > 60 Then
                     Fallo = If(Fallo, New TimeoutException("The steps did not end"))
