@@ -15,11 +15,12 @@ Public Class LecturasTests
                End Sub
     End Function
 
-    Private Sub Rellenar(ByVal Concepto As String, ByVal Lectura As String, ByVal Dosis As String, ByVal Notas As String)
+    Private Sub Anadir(ByVal Concepto As String, ByVal Lectura As String, ByVal Dosis As String, ByVal Notas As String)
         Programa.Buscar(Of ComboBox)(F, "comTiempo").Text = Concepto
         Programa.Buscar(Of TextBox)(F, "txtLectura").Text = Lectura
         Programa.Buscar(Of TextBox)(F, "txtDosis").Text = Dosis
         Programa.Buscar(Of TextBox)(F, "txtNotas").Text = Notas
+        Programa.Pulsar(F, "cmdAnadir")
     End Sub
 
     Private ReadOnly Property Rejilla As ListView
@@ -41,12 +42,9 @@ Public Class LecturasTests
     Public Sub AltaStoresEachGridRowWithFollowingIds()
         P.Ejecutar(Abrir("cmdAlta"),
                    Sub()
-                       Rellenar("Desayuno", "120", "8", "antes de correr")
-                       Programa.Pulsar(F, "cmdAnadir")
-                       Rellenar("Cena", "95", "4/10", "")
-                       Programa.Pulsar(F, "cmdAnadir")
-                       Rellenar("Extra", "60", "0", "")
-                       Programa.Pulsar(F, "cmdAnadir")
+                       Anadir("Desayuno", "120", "8", "antes de correr")
+                       Anadir("Cena", "95", "4/10", "")
+                       Anadir("Extra", "60", "0", "")
                        Rejilla.Items(2).Checked = True
                        Programa.Pulsar(F, "cmdModif")
                        Assert.Equal(2, Rejilla.Items.Count)
@@ -61,8 +59,7 @@ Public Class LecturasTests
     Public Sub AltaRefusesARowWithoutConceptAndAReadingThatIsNotANumber()
         P.Ejecutar(Abrir("cmdAlta"),
                    Sub()
-                       Rellenar("", "120", "8", "")
-                       Programa.Pulsar(F, "cmdAnadir")
+                       Anadir("", "120", "8", "")
                        Assert.Equal(0, Rejilla.Items.Count)
                        Dim Lectura = Programa.Buscar(Of TextBox)(F, "txtLectura")
                        Lectura.Text = "alta"
@@ -77,8 +74,7 @@ Public Class LecturasTests
         P.Ejecutar(Abrir("cmdEli"),
                    Sub()
                        Programa.Pulsar(F, "cmdAlta")
-                       Rellenar("Almuerzo", "110", "5", "")
-                       Programa.Pulsar(F, "cmdAnadir")
+                       Anadir("Almuerzo", "110", "5", "")
                        Assert.True(Rejilla.CheckBoxes)
                        Rejilla.Items(0).Checked = True
                        Programa.Pulsar(F, "cmdModif")
