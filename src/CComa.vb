@@ -18,8 +18,8 @@ Public Class CComa
                 Dim posi As Short
                 If Text.Text.IndexOf(",") > 0 Then
                     posi = (Text.Text.IndexOf(","))
-                    If IsNumeric(Text.Text.IndexOf(CStr(posi + 2))) = True Then Existen2 = True
-                    If IsNumeric(Text.Text.IndexOf(CStr(posi + 1))) = True Then Existen1 = True
+                    If IsNumeric(Mid(Text.Text, posi + 3, 1)) = True Then Existen2 = True
+                    If IsNumeric(Mid(Text.Text, posi + 2, 1)) = True Then Existen1 = True
                     Text.Text = Text.Text.Remove(posi, 1)
                 End If
                 Valor = Valor + 1

@@ -30,6 +30,10 @@ Public Class frmAltaAgenda
     Private Sub cmdAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAceptar.Click
         Dim ocal As DateTime
         ocal = Calendario.SelectionStart
+        If Not (VMedica.Checked Or VEnfermera.Checked Or VAnalisis.Checked) Then
+            MsgBox("Debe seleccionar un tipo de visita", 48, "Informacion del Sistema")
+            Exit Sub
+        End If
         'Si se da de alta una visita del mismo tipo y en la misma hora
         'Se da el caso del cambio del horario en verano y en invierno
         QueEs = MirarOtra()

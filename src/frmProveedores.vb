@@ -425,6 +425,7 @@ Partial Public Class frmProveedores
         Dim f As New frmAyudaLectura
         f.ShowDialog()
         f.Activate()
+        f.Dispose()
     End Sub
 
 

@@ -57,7 +57,7 @@ Partial Public Class frmSelecImMoviAgenda
 
         Catch exc As Exception
             MsgBox(exc.ToString, MsgBoxStyle.Critical, "Informacion del Sistema")
-            oAccess.Quit(Access.AcQuitOption.acQuitPrompt)
+            If Not oAccess Is Nothing Then oAccess.Quit(Access.AcQuitOption.acQuitPrompt)
             Exit Sub
         End Try
 

@@ -46,7 +46,7 @@ Public Class frmSelecImMoviProd
             End If
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Critical, "Informacion del Sistema")
-            oAccess.Quit(Access.AcQuitOption.acQuitPrompt)
+            If Not oAccess Is Nothing Then oAccess.Quit(Access.AcQuitOption.acQuitPrompt)
         End Try
     End Sub
     Private Sub frmSelecImMoviProd_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
