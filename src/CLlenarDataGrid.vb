@@ -21,7 +21,7 @@ Public Class CLlenarDataGrid
             DataGrid.DataSource = dv
 
         Catch ex As Exception
-            MsgBox(ex.ToString, 16, "Informacion del Sistema")
+            MsgBox(ex.ToString, MsgBoxStyle.Critical, "Informacion del Sistema")
         Finally
 
         End Try

@@ -30,7 +30,7 @@ Public Class CNuevaLinea
             Next
             Text.Text = numero
         Catch ex As Exception
-            MsgBox(ex.ToString, 16, "Informacion del Sistema")
+            MsgBox(ex.ToString, MsgBoxStyle.Critical, "Informacion del Sistema")
         Finally
         End Try
     End Sub

@@ -25,7 +25,7 @@ Public Class Datos
             SqlComandoInstruccion.Transaction.Rollback()
             Conexion.Close()
             Correcto = False
-            MsgBox(ex.ToString, 16, "Informacion del Sistema")
+            MsgBox(ex.ToString, MsgBoxStyle.Critical, "Informacion del Sistema")
         Finally
             Conexion.Close()
         End Try

@@ -20,8 +20,8 @@ Module [Global]
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
-        ' a stays 0 if the setup throws. Pressing OK returns 1 and opens the main window.
-        If a = 1 Then
+        ' a stays 0 if the setup throws. Pressing OK opens the main window.
+        If a = MsgBoxResult.Ok Then
             Dim frm As New Mdi()
             frm.ShowDialog()
         End If

@@ -31,7 +31,7 @@ Public Class frmAltaAgenda
         Dim ocal As DateTime
         ocal = Calendario.SelectionStart
         If Not (VMedica.Checked Or VEnfermera.Checked Or VAnalisis.Checked) Then
-            MsgBox("Debe seleccionar un tipo de visita", 48, "Informacion del Sistema")
+            MsgBox("Debe seleccionar un tipo de visita", MsgBoxStyle.Exclamation, "Informacion del Sistema")
             Exit Sub
         End If
         'Si se da de alta una visita del mismo tipo y en la misma hora
@@ -129,8 +129,7 @@ Public Class frmAltaAgenda
         If OtraBool = True Then
             Mensaje = Mensaje & vbCrLf & "¿Desea continuar?"
             RespuestaMirar = MsgBox(Mensaje, MsgBoxStyle.YesNo, "Informacion del Sistema")
-            ' A result of 6 is the Yes button (MsgBoxResult.Yes).
-            If RespuestaMirar = 6 Then
+            If RespuestaMirar = MsgBoxResult.Yes Then
                 OK = True
                 Return True
             Else

@@ -29,7 +29,7 @@ Public Class frmBajaAgenda
             oDs.Borrar(Sql)
 
             If oDs.Correcto = True Then
-                MsgBox("Elementos eliminados", 64, "Informacion del Sistema")
+                MsgBox("Elementos eliminados", MsgBoxStyle.Information, "Informacion del Sistema")
                 ' The grid is reloaded only when Correcto reports success, so it shows the table
                 ' after the delete.
                 Call Cita()
@@ -69,7 +69,7 @@ Public Class frmBajaAgenda
             ' select changes which value is taken here.
             id = CInt(LisCita.Item(fila, 3))
         Catch
-            MsgBox("No hay elementos seleccionados", 64, "Informacion del Sistema")
+            MsgBox("No hay elementos seleccionados", MsgBoxStyle.Information, "Informacion del Sistema")
         End Try
     End Sub
 End Class

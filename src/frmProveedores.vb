@@ -135,7 +135,7 @@ Partial Public Class frmProveedores
     Private Sub Agregar()
 
         If comTiempo.Text = "" Then
-            MsgBox("Falta seleccionar un Concepto", 16, "Informacion del Sistema")
+            MsgBox("Falta seleccionar un Concepto", MsgBoxStyle.Critical, "Informacion del Sistema")
             Exit Sub
         Else
             Dim Lista As New ListViewItem
@@ -193,7 +193,7 @@ Partial Public Class frmProveedores
         Next i
 
         If c.Correcto = True Then
-            MsgBox("Datos almacenados", 64, "Informacion del Sistema")
+            MsgBox("Datos almacenados", MsgBoxStyle.Information, "Informacion del Sistema")
             Limpiar()
             Regilla.Items.Clear()
         End If
@@ -256,7 +256,7 @@ Partial Public Class frmProveedores
         Dim i As Integer
 
         If comTiempo.Text = "" Then
-            MsgBox("Debe seleccionar un Concepto", 48, "Informacion del Sistema")
+            MsgBox("Debe seleccionar un Concepto", MsgBoxStyle.Exclamation, "Informacion del Sistema")
             Exit Sub
         Else
             ' Every row in the grid is written back, not only the edited one.
@@ -278,7 +278,7 @@ Partial Public Class frmProveedores
                 CUpdate.Update(Cad)
             Next i
             If CUpdate.Correcto = True Then
-                MsgBox("Elemento modificado", 64, "Informacion del Sistema")
+                MsgBox("Elemento modificado", MsgBoxStyle.Information, "Informacion del Sistema")
                 Limpiar()
             End If
         End If
@@ -289,9 +289,8 @@ Partial Public Class frmProveedores
         Dim CDel As New CDelete
         Dim CSQL As String
         Dim i As Integer
-        Dim respuesta As Integer = MsgBox("Se dispone a eliminar un elemento. ¿Desea continuar?", 4, "Informacion del Sistema")
-        ' Style 4 shows Yes/No buttons, and 6 is the value returned for Yes.
-        If respuesta = 6 Then
+        Dim respuesta As Integer = MsgBox("Se dispone a eliminar un elemento. ¿Desea continuar?", MsgBoxStyle.YesNo, "Informacion del Sistema")
+        If respuesta = MsgBoxResult.Yes Then
             For i = 0 To Regilla.Items.Count - 1
                 If Regilla.Items(i).Selected = True Then
                     CSQL = "Delete From Lectura Where Id=" & Val(Regilla.Items(i).SubItems(4).Text)
@@ -302,7 +301,7 @@ Partial Public Class frmProveedores
                 End If
             Next
             If CDel.Correcto = True Then
-                MsgBox("Elemento eliminado", 64, "informacion del Sistema")
+                MsgBox("Elemento eliminado", MsgBoxStyle.Information, "informacion del Sistema")
                 Limpiar()
             End If
 
@@ -353,7 +352,7 @@ Partial Public Class frmProveedores
     Private Sub txtLectura_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLectura.Leave
         ' Focus is sent back until the reading is numeric. Dosis gets no such check.
         If IsNumeric(txtLectura.Text) = False Then
-            MsgBox("El campo Lectura solo admite valores numericos", 64, "Informacion del Sistema")
+            MsgBox("El campo Lectura solo admite valores numericos", MsgBoxStyle.Information, "Informacion del Sistema")
             txtLectura.Focus()
         End If
     End Sub
@@ -392,11 +391,11 @@ Partial Public Class frmProveedores
         Next i
 
         If Num > 1 Then
-            MsgBox("Le recordamos que tiene seleccionado MAS de un Elemento", 16, "Informacion del Sistema")
+            MsgBox("Le recordamos que tiene seleccionado MAS de un Elemento", MsgBoxStyle.Critical, "Informacion del Sistema")
             Demas = True
         End If
         If Num < 1 Then
-            MsgBox("Le recordamos no tiene seleccionado ningun Elemento", 16, "Informacion del Sistema")
+            MsgBox("Le recordamos no tiene seleccionado ningun Elemento", MsgBoxStyle.Critical, "Informacion del Sistema")
             Demas = True
         End If
     End Sub
