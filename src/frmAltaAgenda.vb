@@ -97,10 +97,10 @@ Public Class frmAltaAgenda
     End Sub
 
     Private Function MirarOtra() As Boolean
-        Dim dacota As OleDbDataAdapter
-        Dim dsota As DataSet
-        Dim dtota As DataTable
-        Dim drota As DataRow
+        Dim daOtra As OleDbDataAdapter
+        Dim dsOtra As DataSet
+        Dim dtOtra As DataTable
+        Dim drOtra As DataRow
         Dim Mensaje As String
         Dim RespuestaMirar As Integer
         Dim SqlOtra As String
@@ -111,18 +111,16 @@ Public Class frmAltaAgenda
         If VMedica.Checked Then TipoVisita = "Visita medica"
         If VEnfermera.Checked Then TipoVisita = "Visita enfermeria"
         If VAnalisis.Checked Then TipoVisita = "Analisis, Fondo de ojos, etc..."
-        Dim LaFecha As New TextBox()
-        LaFecha.Text = CStr(ocal.Date.Month) & "/" & CStr(ocal.Date.Day) & "/" & CStr(ocal.Date.Year)
         ' Jet reads #...# date literals as month/day/year whatever the locale. Only the date and
         ' the type are compared; the hour is not filtered.
         SqlOtra = "Select Fecha, Hora, Tipo From Agenda Where Fecha=#" & ocal.Date.Month & "/" & ocal.Date.Day & "/" & ocal.Date.Year & "# and Tipo='" & TipoVisita & "'"
 
-        dacota = New OleDbDataAdapter(SqlOtra, Conexion)
-        dsota = New DataSet()
-        dacota.Fill(dsota, "Agenda")
-        dtota = dsota.Tables("Agenda")
+        daOtra = New OleDbDataAdapter(SqlOtra, Conexion)
+        dsOtra = New DataSet()
+        daOtra.Fill(dsOtra, "Agenda")
+        dtOtra = dsOtra.Tables("Agenda")
         OtraBool = False
-        For Each drota In dtota.Rows
+        For Each drOtra In dtOtra.Rows
             OtraBool = True
             Mensaje = "Ya tiene una visita del mismo tipo y en la misma fecha introducida"
         Next
