@@ -8,10 +8,10 @@ Public Class CLlenarDataGrid
     ''' </summary>
     Public Shared Sub LlenaDataGrid(ByVal Sql As String, ByVal Tabla As String, ByVal DataGrid As System.Windows.Forms.DataGrid)
         Try
-            Dim ds As New OleDb.OleDbDataAdapter(Sql, Conexion)
+            Dim Adaptador As New OleDb.OleDbDataAdapter(Sql, Conexion)
 
             Dim Dataset As New DataSet
-            ds.Fill(Dataset, Tabla)
+            Adaptador.Fill(Dataset, Tabla)
             Dim dt As DataTable
             dt = Dataset.Tables(Tabla)
 

@@ -8,9 +8,9 @@ Public Class CNuevaLinea
     Public Shared Sub Linea(ByVal Sql As String, ByVal Tabla As String, ByVal Text As Windows.Forms.TextBox)
         Dim numero As Integer
         Try
-            Dim ds As New OleDb.OleDbDataAdapter(Sql, Conexion)
+            Dim Adaptador As New OleDb.OleDbDataAdapter(Sql, Conexion)
             Dim Dataset As New DataSet
-            ds.Fill(Dataset, Tabla)
+            Adaptador.Fill(Dataset, Tabla)
             Dim dt As DataTable
             dt = Dataset.Tables(Tabla)
             Dim i As Integer

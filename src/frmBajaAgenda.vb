@@ -19,16 +19,16 @@ Public Class frmBajaAgenda
 
 
     Private Sub cmdEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEliminar.Click
-        Dim oDs As New CDelete()
+        Dim CDel As New CDelete()
         Dim Sql As String
 
         Dim Resp As Integer
         Resp = MsgBox("Se dispone a eliminar registros. " & "¿Desea continuar?", vbYesNo, "Informacion del Sistema")
         If Resp = vbYes Then
             Sql = "Delete * From Agenda Where IdVisita=" & id
-            oDs.Borrar(Sql)
+            CDel.Borrar(Sql)
 
-            If oDs.Correcto = True Then
+            If CDel.Correcto = True Then
                 MsgBox("Elementos eliminados", MsgBoxStyle.Information, "Informacion del Sistema")
                 ' The grid is reloaded only when Correcto reports success, so it shows the table
                 ' after the delete.
