@@ -14,14 +14,12 @@ Public Class CFormato
                 Text.Text = Text.Text.Remove(posi, 1).Insert(posi, ",")
                 Return
             End If
-            i = 0
             For i = 0 To 10 'Para borrar (-)
                 If Text.Text.IndexOf("-") > 0 Then
                     Dim posi As Short = (Text.Text.IndexOf("-"))
                     Text.Text = Text.Text.Remove(posi, 1)
                 End If
             Next
-            i = 0
             For i = 0 To 10 'Para borrar (/)
                 If Text.Text.IndexOf("/") > 0 Then
                     Dim posi As Short = (Text.Text.IndexOf("/"))
